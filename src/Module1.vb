@@ -222,17 +222,18 @@ Module Module1
             Case 9
                 dsd1 = x(90)
         End Select
-        ' The order of these tests matters. Units 0 gives the tens word alone, so 10 gives "tien".
-        ' Units 2 and 3 get the "&n" marker, which only the twaalf and dertien replacements below
-        ' remove. Otherwise, for example, 45 gives "vijfenveertig".
+        ' The order of these tests matters. Units 0 gives the tens word alone, so 10 gives "tien",
+        ' and tens 0 gives the units word alone. Units 2 and 3 get the "&n" marker, which the
+        ' twaalf and dertien replacements below take out, and else becomes "ën", as in
+        ' "tweeëntwintig". Otherwise, for example, 45 gives "vijfenveertig".
         If dsd = x(0) Then
             letters = dsd1
+        ElseIf dsd1 = x(0) Then
+            letters = dsd
         ElseIf dsd = x(2) Then
             letters = dsd & "&n" & dsd1
         ElseIf dsd = x(3) Then
             letters = dsd & "&n" & dsd1
-        ElseIf dsd1 = x(0) Then
-            letters = dsd
         Else
             letters = dsd & "en" & dsd1
         End If
@@ -259,6 +260,8 @@ Module Module1
         letters = achtentien
         Dim negenentien As String = Replace(letters, "negenentien", "negentien", 1, -1, CompareMethod.Binary)
         letters = negenentien
+        Dim trema As String = Replace(letters, "&n", "ën", 1, -1, CompareMethod.Binary)
+        letters = trema
 
         ' Hundreds digit 1 gives "honderd" on its own, not "eenhonderd".
         Select Case d1
@@ -360,12 +363,12 @@ Module Module1
 
         If dsd = x(0) Then
             letters = dsd1
+        ElseIf dsd1 = x(0) Then
+            letters = dsd
         ElseIf dsd = x(2) Then
             letters = dsd & "&n" & dsd1
         ElseIf dsd = x(3) Then
             letters = dsd & "&n" & dsd1
-        ElseIf dsd1 = x(0) Then
-            letters = dsd
         Else
             letters = dsd & "en" & dsd1
         End If
@@ -388,6 +391,8 @@ Module Module1
         letters = achtentien
         Dim negenentien As String = Replace(letters, "negenentien", "negentien", 1, -1, CompareMethod.Binary)
         letters = negenentien
+        Dim trema As String = Replace(letters, "&n", "ën", 1, -1, CompareMethod.Binary)
+        letters = trema
         ' Removes every "een" from the units and tens so that a group of 1 gives "duizend" and not
         ' "eenduizend". It runs before the hundreds prefix is added, so the hundreds word is not
         ' touched.
@@ -502,12 +507,12 @@ Module Module1
         End Select
         If dsd = x(0) Then
             letters = dsd1
+        ElseIf dsd1 = x(0) Then
+            letters = dsd
         ElseIf dsd = x(2) Then
             letters = dsd & "&n" & dsd1
         ElseIf dsd = x(3) Then
             letters = dsd & "&n" & dsd1
-        ElseIf dsd1 = x(0) Then
-            letters = dsd
         Else
             letters = dsd & "en" & dsd1
         End If
@@ -530,6 +535,8 @@ Module Module1
         letters = achtentien
         Dim negenentien As String = Replace(letters, "negenentien", "negentien", 1, -1, CompareMethod.Binary)
         letters = negenentien
+        Dim trema As String = Replace(letters, "&n", "ën", 1, -1, CompareMethod.Binary)
+        letters = trema
 
         Select Case d7
             Case 0
@@ -639,12 +646,12 @@ Module Module1
         End Select
         If dsd = x(0) Then
             letters = dsd1
+        ElseIf dsd1 = x(0) Then
+            letters = dsd
         ElseIf dsd = x(2) Then
             letters = dsd & "&n" & dsd1
         ElseIf dsd = x(3) Then
             letters = dsd & "&n" & dsd1
-        ElseIf dsd1 = x(0) Then
-            letters = dsd
         Else
             letters = dsd & "en" & dsd1
         End If
@@ -667,6 +674,8 @@ Module Module1
         letters = achtentien
         Dim negenentien As String = Replace(letters, "negenentien", "negentien", 1, -1, CompareMethod.Binary)
         letters = negenentien
+        Dim trema As String = Replace(letters, "&n", "ën", 1, -1, CompareMethod.Binary)
+        letters = trema
 
         Select Case d1
             Case 0

@@ -33,4 +33,12 @@ Public Class Module1Tests
                       ""},
                      Omzetten("1234567", "45", "12345678901", "1000000", "", "123456789012"))
     End Sub
+
+    <Fact>
+    Public Sub TweeEnDrieKrijgenEenTrema()
+        Assert.Equal({"twee", "drie", "tweeëntwintig", "drieëntwintig", "honderdtweeëntwintig",
+                      "tweeduizend ", "tweeëntwintigduizend ", "twee miljoen ", "drieëntwintig miljard ",
+                      "twaalf", "dertien", ""},
+                     Omzetten("2", "3", "22", "23", "122", "2000", "22000", "2000000", "23000000000", "12", "13"))
+    End Sub
 End Class
