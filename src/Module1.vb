@@ -393,11 +393,12 @@ Module Module1
         letters = negenentien
         Dim trema As String = Replace(letters, "&n", "ën", 1, -1, CompareMethod.Binary)
         letters = trema
-        ' Removes every "een" from the units and tens so that a group of 1 gives "duizend" and not
-        ' "eenduizend". It runs before the hundreds prefix is added, so the hundreds word is not
-        ' touched.
-        Dim alleeenentien As String = Replace(letters, "een", "", 1, -1, CompareMethod.Binary)
-        letters = alleeenentien
+        ' Removes the "een" of a group whose value is 1, so that it gives "duizend" and not
+        ' "eenduizend". 21 and 101 keep their "een".
+        If Val(deel2) = 1 Then
+            Dim alleeenentien As String = Replace(letters, "een", "", 1, -1, CompareMethod.Binary)
+            letters = alleeenentien
+        End If
 
         Select Case d4
             Case 0

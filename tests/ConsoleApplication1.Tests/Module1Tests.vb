@@ -41,4 +41,11 @@ Public Class Module1Tests
                       "twaalf", "dertien", ""},
                      Omzetten("2", "3", "22", "23", "122", "2000", "22000", "2000000", "23000000000", "12", "13"))
     End Sub
+
+    <Fact>
+    Public Sub AlleenDuizendtalEenVerliestEen()
+        Assert.Equal({"duizend ", "eenentwintigduizend ", "eenendertigduizend ", "honderdeenduizend ",
+                      "honderdduizend ", "een miljoen duizend ", ""},
+                     Omzetten("1000", "21000", "31000", "101000", "100000", "1001000"))
+    End Sub
 End Class
