@@ -76,6 +76,8 @@ Module Module1
         s = Console.ReadLine
 
         Dim tes As New System.IO.StreamWriter("woorden.txt")
+        ' Each line is written through at once, so the lines before one that fails are kept.
+        tes.AutoFlush = True
 
         ' ReadLine returns Nothing only at end of file. An empty line comes back as "" and still
         ' goes through the loop.
