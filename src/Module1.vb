@@ -244,25 +244,25 @@ Module Module1
         ' Rewrites unit+"en"+"tien" into the teen word, for example 11 "eenentien" gives "elf" and
         ' 14 "vierentien" gives "veertien". This runs before the hundreds are prefixed, so it
         ' never sees "honderd".
-        Dim eenentien As String = Replace(letters, "eenentien", "elf", 1, -1, CompareMethod.Binary)
+        Dim eenentien As String = Replace(letters, "eenentien", "elf")
         letters = eenentien
-        Dim tweeentien As String = Replace(letters, "twee&ntien", "twaalf", 1, -1, CompareMethod.Binary)
+        Dim tweeentien As String = Replace(letters, "twee&ntien", "twaalf")
         letters = tweeentien
-        Dim drieentien As String = Replace(letters, "drie&ntien", "dertien", 1, -1, CompareMethod.Binary)
+        Dim drieentien As String = Replace(letters, "drie&ntien", "dertien")
         letters = drieentien
-        Dim vierentien As String = Replace(letters, "vierentien", "veertien", 1, -1, CompareMethod.Binary)
+        Dim vierentien As String = Replace(letters, "vierentien", "veertien")
         letters = vierentien
-        Dim vijfentien As String = Replace(letters, "vijfentien", "vijftien", 1, -1, CompareMethod.Binary)
+        Dim vijfentien As String = Replace(letters, "vijfentien", "vijftien")
         letters = vijfentien
-        Dim zesentien As String = Replace(letters, "zesentien", "zestien", 1, -1, CompareMethod.Binary)
+        Dim zesentien As String = Replace(letters, "zesentien", "zestien")
         letters = zesentien
-        Dim zevenentien As String = Replace(letters, "zevenentien", "zeventien", 1, -1, CompareMethod.Binary)
+        Dim zevenentien As String = Replace(letters, "zevenentien", "zeventien")
         letters = zevenentien
-        Dim achtentien As String = Replace(letters, "achtentien", "achttien", 1, -1, CompareMethod.Binary)
+        Dim achtentien As String = Replace(letters, "achtentien", "achttien")
         letters = achtentien
-        Dim negenentien As String = Replace(letters, "negenentien", "negentien", 1, -1, CompareMethod.Binary)
+        Dim negenentien As String = Replace(letters, "negenentien", "negentien")
         letters = negenentien
-        Dim trema As String = Replace(letters, "&n", "ën", 1, -1, CompareMethod.Binary)
+        Dim trema As String = Replace(letters, "&n", "ën")
         letters = trema
 
         ' Hundreds digit 1 gives "honderd" on its own, not "eenhonderd".
@@ -375,30 +375,30 @@ Module Module1
             letters = dsd & "en" & dsd1
         End If
 
-        Dim eenentien As String = Replace(letters, "eenentien", "elf", 1, -1, CompareMethod.Binary)
+        Dim eenentien As String = Replace(letters, "eenentien", "elf")
         letters = eenentien
-        Dim tweeentien As String = Replace(letters, "twee&ntien", "twaalf", 1, -1, CompareMethod.Binary)
+        Dim tweeentien As String = Replace(letters, "twee&ntien", "twaalf")
         letters = tweeentien
-        Dim drieentien As String = Replace(letters, "drie&ntien", "dertien", 1, -1, CompareMethod.Binary)
+        Dim drieentien As String = Replace(letters, "drie&ntien", "dertien")
         letters = drieentien
-        Dim vierentien As String = Replace(letters, "vierentien", "veertien", 1, -1, CompareMethod.Binary)
+        Dim vierentien As String = Replace(letters, "vierentien", "veertien")
         letters = vierentien
-        Dim vijfentien As String = Replace(letters, "vijfentien", "vijftien", 1, -1, CompareMethod.Binary)
+        Dim vijfentien As String = Replace(letters, "vijfentien", "vijftien")
         letters = vijfentien
-        Dim zesentien As String = Replace(letters, "zesentien", "zestien", 1, -1, CompareMethod.Binary)
+        Dim zesentien As String = Replace(letters, "zesentien", "zestien")
         letters = zesentien
-        Dim zevenentien As String = Replace(letters, "zevenentien", "zeventien", 1, -1, CompareMethod.Binary)
+        Dim zevenentien As String = Replace(letters, "zevenentien", "zeventien")
         letters = zevenentien
-        Dim achtentien As String = Replace(letters, "achtentien", "achttien", 1, -1, CompareMethod.Binary)
+        Dim achtentien As String = Replace(letters, "achtentien", "achttien")
         letters = achtentien
-        Dim negenentien As String = Replace(letters, "negenentien", "negentien", 1, -1, CompareMethod.Binary)
+        Dim negenentien As String = Replace(letters, "negenentien", "negentien")
         letters = negenentien
-        Dim trema As String = Replace(letters, "&n", "ën", 1, -1, CompareMethod.Binary)
+        Dim trema As String = Replace(letters, "&n", "ën")
         letters = trema
         ' Removes the "een" of a group whose value is 1, so that it gives "duizend" and not
         ' "eenduizend". 21 and 101 keep their "een".
         If Val(deel2) = 1 Then
-            Dim alleeenentien As String = Replace(letters, "een", "", 1, -1, CompareMethod.Binary)
+            Dim alleeenentien As String = Replace(letters, "een", "")
             letters = alleeenentien
         End If
 
@@ -520,25 +520,25 @@ Module Module1
             letters = dsd & "en" & dsd1
         End If
 
-        Dim eenentien As String = Replace(letters, "eenentien", "elf", 1, -1, CompareMethod.Binary)
+        Dim eenentien As String = Replace(letters, "eenentien", "elf")
         letters = eenentien
-        Dim tweeentien As String = Replace(letters, "twee&ntien", "twaalf", 1, -1, CompareMethod.Binary)
+        Dim tweeentien As String = Replace(letters, "twee&ntien", "twaalf")
         letters = tweeentien
-        Dim drieentien As String = Replace(letters, "drie&ntien", "dertien", 1, -1, CompareMethod.Binary)
+        Dim drieentien As String = Replace(letters, "drie&ntien", "dertien")
         letters = drieentien
-        Dim vierentien As String = Replace(letters, "vierentien", "veertien", 1, -1, CompareMethod.Binary)
+        Dim vierentien As String = Replace(letters, "vierentien", "veertien")
         letters = vierentien
-        Dim vijfentien As String = Replace(letters, "vijfentien", "vijftien", 1, -1, CompareMethod.Binary)
+        Dim vijfentien As String = Replace(letters, "vijfentien", "vijftien")
         letters = vijfentien
-        Dim zesentien As String = Replace(letters, "zesentien", "zestien", 1, -1, CompareMethod.Binary)
+        Dim zesentien As String = Replace(letters, "zesentien", "zestien")
         letters = zesentien
-        Dim zevenentien As String = Replace(letters, "zevenentien", "zeventien", 1, -1, CompareMethod.Binary)
+        Dim zevenentien As String = Replace(letters, "zevenentien", "zeventien")
         letters = zevenentien
-        Dim achtentien As String = Replace(letters, "achtentien", "achttien", 1, -1, CompareMethod.Binary)
+        Dim achtentien As String = Replace(letters, "achtentien", "achttien")
         letters = achtentien
-        Dim negenentien As String = Replace(letters, "negenentien", "negentien", 1, -1, CompareMethod.Binary)
+        Dim negenentien As String = Replace(letters, "negenentien", "negentien")
         letters = negenentien
-        Dim trema As String = Replace(letters, "&n", "ën", 1, -1, CompareMethod.Binary)
+        Dim trema As String = Replace(letters, "&n", "ën")
         letters = trema
 
         Select Case d7
@@ -659,25 +659,25 @@ Module Module1
             letters = dsd & "en" & dsd1
         End If
 
-        Dim eenentien As String = Replace(letters, "eenentien", "elf", 1, -1, CompareMethod.Binary)
+        Dim eenentien As String = Replace(letters, "eenentien", "elf")
         letters = eenentien
-        Dim tweeentien As String = Replace(letters, "twee&ntien", "twaalf", 1, -1, CompareMethod.Binary)
+        Dim tweeentien As String = Replace(letters, "twee&ntien", "twaalf")
         letters = tweeentien
-        Dim drieentien As String = Replace(letters, "drie&ntien", "dertien", 1, -1, CompareMethod.Binary)
+        Dim drieentien As String = Replace(letters, "drie&ntien", "dertien")
         letters = drieentien
-        Dim vierentien As String = Replace(letters, "vierentien", "veertien", 1, -1, CompareMethod.Binary)
+        Dim vierentien As String = Replace(letters, "vierentien", "veertien")
         letters = vierentien
-        Dim vijfentien As String = Replace(letters, "vijfentien", "vijftien", 1, -1, CompareMethod.Binary)
+        Dim vijfentien As String = Replace(letters, "vijfentien", "vijftien")
         letters = vijfentien
-        Dim zesentien As String = Replace(letters, "zesentien", "zestien", 1, -1, CompareMethod.Binary)
+        Dim zesentien As String = Replace(letters, "zesentien", "zestien")
         letters = zesentien
-        Dim zevenentien As String = Replace(letters, "zevenentien", "zeventien", 1, -1, CompareMethod.Binary)
+        Dim zevenentien As String = Replace(letters, "zevenentien", "zeventien")
         letters = zevenentien
-        Dim achtentien As String = Replace(letters, "achtentien", "achttien", 1, -1, CompareMethod.Binary)
+        Dim achtentien As String = Replace(letters, "achtentien", "achttien")
         letters = achtentien
-        Dim negenentien As String = Replace(letters, "negenentien", "negentien", 1, -1, CompareMethod.Binary)
+        Dim negenentien As String = Replace(letters, "negenentien", "negentien")
         letters = negenentien
-        Dim trema As String = Replace(letters, "&n", "ën", 1, -1, CompareMethod.Binary)
+        Dim trema As String = Replace(letters, "&n", "ën")
         letters = trema
 
         Select Case d1
