@@ -4,7 +4,6 @@
 ''' units, omzet2 for thousands, omzet3 for millions and omzet4 for milliards.
 ''' </summary>
 Module Module1
-    Private getalwoord As String
     ''' <summary>
     ''' Module-level state shared by the routines. Main writes deel1 to deel4, and omzet1 to omzet4
     ''' write the matching deelNtotaal, which woordomzet joins.
@@ -135,13 +134,10 @@ Module Module1
             woordomzet()
             deel1totaal = ""
 
-            Dim xx As String = heelwoord
-            s = getalwoord
-
             ' This points the console at woorden.txt again on every pass, so the WriteLine below
             ' goes to the file and not to the screen.
             Console.SetOut(tes)
-            Console.WriteLine(xx)
+            Console.WriteLine(heelwoord)
             s = Console.ReadLine
         Loop
         ' s is Nothing after the loop, so this only adds a line break at the end of the file.
