@@ -74,9 +74,9 @@ Module Module1
         Console.SetIn(New System.IO.StreamReader("getallen.txt"))
         s = Console.ReadLine
 
-        Dim tes As New System.IO.StreamWriter("woorden.txt")
+        Dim woorden As New System.IO.StreamWriter("woorden.txt")
         ' Each line is written through at once, so the lines before one that fails are kept.
-        tes.AutoFlush = True
+        woorden.AutoFlush = True
 
         ' ReadLine returns Nothing only at end of file. An empty line comes back as "" and still
         ' goes through the loop.
@@ -136,14 +136,14 @@ Module Module1
 
             ' This points the console at woorden.txt again on every pass, so the WriteLine below
             ' goes to the file and not to the screen.
-            Console.SetOut(tes)
+            Console.SetOut(woorden)
             Console.WriteLine(heelwoord)
             s = Console.ReadLine
         Loop
         ' s is Nothing after the loop, so this only adds a line break at the end of the file.
-        tes.WriteLine(s)
+        woorden.WriteLine(s)
 
-        tes.Close()
+        woorden.Close()
 
         Console.ReadLine()
     End Sub
